@@ -19,7 +19,7 @@ Public Class frmInRepeat
         ArrTemp = Split(inDays, vbTab)
 
         ' mSearch returns False only when the day limit is exceeded.
-        If Not mSearch(ArrTemp) Then Me.Dispose()
+        If Not mSearch(ArrTemp) Then Me.Close()
 
         LoadChk = True
 

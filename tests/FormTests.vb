@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports galvaVo
-
 ' Each test starts the program as modMain does and drives the dialog from a timer on its own
 ' message loop, one step a tick; what the start prints and the message boxes shown are returned.
 Public Class FormTests

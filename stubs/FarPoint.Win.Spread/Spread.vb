@@ -214,7 +214,7 @@ Namespace FarPoint.Win.Spread
         End Function
 
         ' Each shown cell of the first sheet with its bounds; a cell spanning columns covers them.
-        Private Iterator Function Layout() As IEnumerable(Of (Row As Integer, Column As Integer, Bounds As Rectangle))
+        Private Iterator Function CellPlaces() As IEnumerable(Of (Row As Integer, Column As Integer, Bounds As Rectangle))
             If Sheets.Count = 0 Then Return
             Dim sheet = Sheets(0)
             Dim y = 0
@@ -236,7 +236,7 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
-            For Each place In Layout()
+            For Each place In CellPlaces()
                 Dim cell = Sheets(0).Cells(place.Row, place.Column)
                 Dim bounds = place.Bounds
                 Dim font = If(Sheets(0).Columns(place.Column).Font, Me.Font)
@@ -263,7 +263,7 @@ Namespace FarPoint.Win.Spread
 
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
-            For Each place In Layout()
+            For Each place In CellPlaces()
                 If Not place.Bounds.Contains(e.Location) Then Continue For
                 Dim cell = Sheets(0).Cells(place.Row, place.Column)
                 If TypeOf cell.CellType Is CellType.CheckBoxCellType Then cell.Value = Not IsChecked(cell.Value)

@@ -362,6 +362,9 @@ Next_Rows:
 
         Else
             maxDays += 1
+            ' mSearch left only the rows it filled; one more row takes the new day when the last
+            ' week is full, and mSearch trims it again when it is not needed.
+            spr_Cal.Sheets(0).RowCount += 1
             ' No dayArr is passed, so dates are rewritten from Symd while existing ticks stay in
             ' their cells.
             Me.mSearch()

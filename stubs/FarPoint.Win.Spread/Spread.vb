@@ -101,7 +101,8 @@ Namespace FarPoint.Win.Spread
         End Property
     End Class
 
-    ' Cells are kept by row and column whatever RowCount is at the time.
+    ' Cells are kept by row and column; a row at or beyond RowCount is not in the sheet, and what
+    ' is written to it is lost.
     Public Class Cells
         Private ReadOnly sheet As SheetView
         Private ReadOnly items As New Dictionary(Of Point, Cell)
@@ -112,6 +113,7 @@ Namespace FarPoint.Win.Spread
 
         Default Public ReadOnly Property Item(row As Integer, column As Integer) As Cell
             Get
+                If row >= sheet.RowCount Then Return New Cell With {.Sheet = sheet}
                 Dim key As New Point(column, row)
                 If Not items.ContainsKey(key) Then items(key) = New Cell With {.Sheet = sheet}
                 Return items(key)

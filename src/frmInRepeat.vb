@@ -108,7 +108,7 @@ Public Class frmInRepeat
             End If
 
             '공휴일 체크
-            Dim hide As Boolean = modInReapeat.gonghyuSeek(baseSymd)
+            Dim holiday As Boolean = modInReapeat.gonghyuSeek(baseSymd)
 
             '색상 처리
             Select Case startDowNum
@@ -117,7 +117,7 @@ Public Class frmInRepeat
                     spr_Cal.Sheets(0).Cells(sprArrRow, startDowNum * 2).ForeColor = Color.Red
                 Case 7
                     '토요일
-                    If hide Then
+                    If holiday Then
                         '토요일+공휴일
                         spr_Cal.Sheets(0).Cells(sprArrRow, startDowNum * 2).ForeColor = Color.Red
                     Else
@@ -125,7 +125,7 @@ Public Class frmInRepeat
                         spr_Cal.Sheets(0).Cells(sprArrRow, startDowNum * 2).ForeColor = Color.Blue
                     End If
                 Case Else
-                    If hide Then
+                    If holiday Then
                         '공휴일, 월,화,수,목,금
                         spr_Cal.Sheets(0).Cells(sprArrRow, startDowNum * 2).ForeColor = Color.Red
                     End If

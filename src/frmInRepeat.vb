@@ -311,8 +311,8 @@ Next_Rows:
 
     Private Sub btn_mOk_Click(sender As Object, e As EventArgs) Handles btn_mOk.Click
         Dim ArrPoint() As String
-        Dim i As Long, col As Long, rep As Long
-        Dim Ung As Integer
+        Dim i As Long, sprArrRow As Long, dateCol As Long
+        Dim dowNum As Integer
         Dim ch As Boolean
         ' ReDim gives maxDays+1 slots and the last stays Nothing, so Join adds an empty trailing
         ' field; the UBound(dayArr) >= i test in mSearch needs that extra field to reach the last
@@ -321,23 +321,23 @@ Next_Rows:
         ch = False
 
 
-        Ung = Weekday(ModCommon.Dtrim(Symd), vbSunday)
+        dowNum = Weekday(ModCommon.Dtrim(Symd), vbSunday)
 
-        col = 1
+        sprArrRow = 1
         For i = 0 To maxDays - 1
-            rep = Ung * 2
+            dateCol = dowNum * 2
             ' Walks the cells in the same order mSearch filled them; True or 1 counts as ticked.
-            If spr_Cal.Sheets(0).Cells(col, rep - 1).Value Then
+            If spr_Cal.Sheets(0).Cells(sprArrRow, dateCol - 1).Value Then
                 ch = True
                 ArrPoint(i) = "1"
             Else
                 ArrPoint(i) = "0"
             End If
 
-            Ung = Ung + 1
-            If Ung > 7 Then
-                col = col + 1
-                Ung = 1
+            dowNum = dowNum + 1
+            If dowNum > 7 Then
+                sprArrRow = sprArrRow + 1
+                dowNum = 1
             End If
         Next i
 

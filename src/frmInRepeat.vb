@@ -15,11 +15,8 @@ Public Class frmInRepeat
 
         Me.DesktopLocation = New System.Drawing.Point(200, 200)
 
-        Dim ArrTemp() As String
-        ArrTemp = Split(inDays, vbTab)
-
         ' mSearch returns False only when the day limit is exceeded.
-        If Not mSearch(ArrTemp) Then Me.Close()
+        If Not mSearch(Split(inDays, vbTab)) Then Me.Close()
 
         LoadChk = True
 
